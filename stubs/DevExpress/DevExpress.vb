@@ -96,7 +96,7 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
 
-        Private ReadOnly Tips As New System.Windows.Forms.ToolTip
+        Private ReadOnly Tips As New System.Windows.Forms.ToolTip With {.ShowAlways = True}
 
         Public Sub New()
             ImageOptions = New SimpleButtonImageOptions(Me)
@@ -108,10 +108,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
         Public Property ButtonStyle As Global.DevExpress.XtraEditors.Controls.BorderStyles
 
-        Public Property ToolTip As String
-            Get
-                Return Tips.GetToolTip(Me)
-            End Get
+        Public WriteOnly Property ToolTip As String
             Set(value As String)
                 Tips.SetToolTip(Me, value)
             End Set
@@ -167,10 +164,7 @@ Namespace DevExpress.XtraGrid.Columns
 
         Public Property FieldName As String
 
-        Public Property Visible As Boolean
-            Get
-                Return Cell.Visible
-            End Get
+        Public WriteOnly Property Visible As Boolean
             Set(value As Boolean)
                 Cell.Visible = value
             End Set
