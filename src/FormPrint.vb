@@ -101,6 +101,7 @@ Public Class FormPrint
         Dim MostrarConfiguracoes As New FormSelecionarImpressora
         With MostrarConfiguracoes
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 End Class

@@ -403,7 +403,9 @@ Namespace DevExpress.XtraGrid.Views.Tile
         End Property
 
         Protected Friend Overrides Sub ShowRows()
-            Panel.Controls.Clear()
+            For Each antigo In Panel.Controls.Cast(Of Control).ToArray()
+                antigo.Dispose()
+            Next
             For Each element In TileTemplate
                 element.View = Me
             Next
