@@ -221,7 +221,6 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum GridMultiSelectMode
-        RowSelect
         CheckBoxRowSelect
     End Enum
 
