@@ -26,7 +26,7 @@ Partial Class FormSelecionarImpressora
         Dim TableRowDefinition1 As DevExpress.XtraEditors.TableLayout.TableRowDefinition = New DevExpress.XtraEditors.TableLayout.TableRowDefinition()
         Dim TileViewItemElement1 As DevExpress.XtraGrid.Views.Tile.TileViewItemElement = New DevExpress.XtraGrid.Views.Tile.TileViewItemElement()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormSelecionarImpressora))
-        Me.lblEscolhaTipoArt = New System.Windows.Forms.Label()
+        Me.lblSelecioneImpressora = New System.Windows.Forms.Label()
         Me.gcImpressoras = New DevExpress.XtraGrid.GridControl()
         Me.gc_tvImpressoras = New DevExpress.XtraGrid.Views.Tile.TileView()
         Me.btnSair = New DevExpress.XtraEditors.SimpleButton()
@@ -34,17 +34,17 @@ Partial Class FormSelecionarImpressora
         CType(Me.gc_tvImpressoras, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'lblEscolhaTipoArt
+        'lblSelecioneImpressora
         '
-        Me.lblEscolhaTipoArt.AutoSize = True
-        Me.lblEscolhaTipoArt.BackColor = System.Drawing.Color.Transparent
-        Me.lblEscolhaTipoArt.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblEscolhaTipoArt.ForeColor = System.Drawing.Color.Black
-        Me.lblEscolhaTipoArt.Location = New System.Drawing.Point(12, 21)
-        Me.lblEscolhaTipoArt.Name = "lblEscolhaTipoArt"
-        Me.lblEscolhaTipoArt.Size = New System.Drawing.Size(200, 20)
-        Me.lblEscolhaTipoArt.TabIndex = 4
-        Me.lblEscolhaTipoArt.Text = "Selecione uma impressora:"
+        Me.lblSelecioneImpressora.AutoSize = True
+        Me.lblSelecioneImpressora.BackColor = System.Drawing.Color.Transparent
+        Me.lblSelecioneImpressora.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSelecioneImpressora.ForeColor = System.Drawing.Color.Black
+        Me.lblSelecioneImpressora.Location = New System.Drawing.Point(12, 21)
+        Me.lblSelecioneImpressora.Name = "lblSelecioneImpressora"
+        Me.lblSelecioneImpressora.Size = New System.Drawing.Size(200, 20)
+        Me.lblSelecioneImpressora.TabIndex = 4
+        Me.lblSelecioneImpressora.Text = "Selecione uma impressora:"
         '
         'gcImpressoras
         '
@@ -88,7 +88,7 @@ Partial Class FormSelecionarImpressora
         Me.ClientSize = New System.Drawing.Size(451, 376)
         Me.Controls.Add(Me.btnSair)
         Me.Controls.Add(Me.gcImpressoras)
-        Me.Controls.Add(Me.lblEscolhaTipoArt)
+        Me.Controls.Add(Me.lblSelecioneImpressora)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -101,7 +101,7 @@ Partial Class FormSelecionarImpressora
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents lblEscolhaTipoArt As Label
+    Friend WithEvents lblSelecioneImpressora As Label
     Friend WithEvents gcImpressoras As DevExpress.XtraGrid.GridControl
     Friend WithEvents gc_tvImpressoras As DevExpress.XtraGrid.Views.Tile.TileView
     Friend WithEvents btnSair As DevExpress.XtraEditors.SimpleButton
