@@ -98,8 +98,8 @@ Public Class FormPrint
 
 
     Private Sub MostrarConfiguracoes()
-        Dim MostrarConfiguracoes As New FormSelecionarImpressora
-        With MostrarConfiguracoes
+        Dim SelecionarImpressora As New FormSelecionarImpressora
+        With SelecionarImpressora
             .ShowDialog()
             .Dispose()
         End With
