@@ -12,7 +12,7 @@ Public Class FormSelecionarImpressora
         Me.gcImpressoras.DataSource = PrinterSettings.InstalledPrinters
 
         'indica qual a coluna a apresentar
-        TryCast(Me.gc_tvImpressoras.TileTemplate.Item(0), DevExpress.XtraGrid.Views.Tile.TileViewItemElement).Column = Me.gc_tvImpressoras.Columns("Column")
+        Me.gc_tvImpressoras.TileTemplate.Item(0).Column = Me.gc_tvImpressoras.Columns("Column")
 
     End Sub
 
